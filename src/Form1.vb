@@ -76,8 +76,8 @@ Public Class Form1
 
         ' dfull.ico and dempty.ico in the program folder are shown until a style is dropped onto a
         ' slot.
-        PictureBox1.Image = Image.FromFile(mainpath & "\dfull.ico")
-        PictureBox2.Image = Image.FromFile(mainpath & "\dempty.ico")
+        PictureBox1.Image = Image.FromFile(Path.Combine(mainpath, "dfull.ico"))
+        PictureBox2.Image = Image.FromFile(Path.Combine(mainpath, "dempty.ico"))
 
         ' These are the icon numbers Apply writes if nothing has been dropped: 0 for empty and 1
         ' for full.
@@ -116,7 +116,7 @@ Public Class Form1
         Else
             ' The picture is loaded from the toilets subfolder, while lastfullnum keeps the list
             ' index that Apply writes as the Full icon number.
-            PictureBox1.Image = Image.FromFile(mainpath & "\toilets\" & selitem)
+            PictureBox1.Image = Image.FromFile(Path.Combine(mainpath, "toilets", selitem))
             lastfull = selitem
         End If
     End Sub
@@ -157,7 +157,7 @@ Public Class Form1
         If selitem = "" Then
             Exit Sub
         Else
-            PictureBox2.Image = Image.FromFile(mainpath & "\toilets\" & selitem)
+            PictureBox2.Image = Image.FromFile(Path.Combine(mainpath, "toilets", selitem))
             lastempty = selitem
         End If
     End Sub
