@@ -24,6 +24,7 @@ for name in explorer.exe regedit; do
     -o "stubs/bin/$name" "stubs/${name%.exe}/bin/Debug/net48/${name%.exe}.exe" >/dev/null
 done
 source stubs/env.sh
-runner=~/.nuget/packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe
+packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
+runner="$packages/nunit.consolerunner/3.22.0/tools/nunit3-console.exe"
 HOME=$(mktemp -d) xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" --inprocess \
   --result=tests/bin/TestResult.xml tests/bin/Debug/net48/desktoptoilet6.Tests.dll
