@@ -12,7 +12,7 @@ if ((${#need[@]})); then
   sudo=$( [ "$(id -u)" = 0 ] || echo sudo )
   $sudo apt-get update -q && $sudo env DEBIAN_FRONTEND=noninteractive apt-get install -y -q "${need[@]}"
 fi
-chmcmd src/help/toilet.hhp >/dev/null
+(cd src/help && chmcmd toilet.hhp >/dev/null)
 for project in tests/desktoptoilet6.Tests.vbproj stubs/explorer stubs/regedit; do dotnet build "$project"; done
 mkdir -p stubs/bin
 gcc -shared -fPIC -o stubs/bin/libuser32.so stubs/winapi/winapi.c
