@@ -101,9 +101,6 @@ Public Class Form1
 
         Dim selitem As String = ""
         If lvwPathFiles.SelectedItems.Count > 0 Then
-            Dim n As ListViewItem
-            n = lvwPathFiles.SelectedItems(0)
-
             Dim current As ListViewItem
             For Each current In lvwPathFiles.SelectedItems
                 selitem = current.Text
@@ -144,9 +141,6 @@ Public Class Form1
 
         Dim selitem As String = ""
         If lvwPathFiles.SelectedItems.Count > 0 Then
-            Dim n As ListViewItem
-            n = lvwPathFiles.SelectedItems(0)
-
             Dim current As ListViewItem
             For Each current In lvwPathFiles.SelectedItems
                 selitem = current.Text
@@ -279,7 +273,6 @@ Public Class Form1
     ''' and closes it, matching the caption loaded from shell32.dll.
     ''' </summary>
     Private Sub ButtonItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
-        Environment.GetFolderPath(Environment.SpecialFolder.System)
         Dim result As MsgBoxResult = MsgBox("This command will set the Recycle Bin icon and caption to the system default." & vbCr & vbCr & "Do you want to continue?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Toilet")
         Application.DoEvents()
 
