@@ -309,12 +309,12 @@ Public Class Form1
 
         ' Waits about two seconds using the same seconds-based check. Starting at second 58, the
         ' wait ends at second 0.
-        Dim deactivatetime As Integer = 2
-        Dim expirytime As Long
-        expirytime = Date.Now.Second
+        Dim waitseconds As Integer = 2
+        Dim waitstart As Long
+        waitstart = Date.Now.Second
         Do
             Application.DoEvents()
-        Loop Until Date.Now.Second >= expirytime + deactivatetime Or Date.Now.Second < expirytime
+        Loop Until Date.Now.Second >= waitstart + waitseconds Or Date.Now.Second < waitstart
 
         Dim p4 As New Process
         p4.StartInfo.UseShellExecute = True
@@ -336,8 +336,8 @@ Public Class Form1
         Dim bincaption As String
 
         ' If shell32.dll cannot be loaded, the cursor is restored and the window is left open.
-        m_hUser32 = LoadLibrary("shell32.dll")
-        If m_hUser32.Equals(IntPtr.Zero) Then
+        m_hShell32 = LoadLibrary("shell32.dll")
+        If m_hShell32.Equals(IntPtr.Zero) Then
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
@@ -345,8 +345,8 @@ Public Class Form1
         ' LoadString fills the 255-space buffer and returns the character count. Left keeps only
         ' that many characters; a return of 11 keeps 11.
         sFolder = Space(255)
-        retval = LoadString(m_hUser32, 8964, sFolder, 254)
-        FreeLibrary(m_hUser32)
+        retval = LoadString(m_hShell32, 8964, sFolder, 254)
+        FreeLibrary(m_hShell32)
         bincaption = Strings.Left(sFolder, retval)
 
         Dim hwndt As IntPtr

@@ -9,7 +9,7 @@ Module Module1
     Public lastfullnum As Integer
     Public lastfull As String
     Public lastempty As String
-    Public m_hUser32 As IntPtr
+    Public m_hShell32 As IntPtr
 
     Private Const LVM_SETICONSPACING As Integer = &H1035
 
